@@ -24,7 +24,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://dataservice.example/sCCService.asmx")>  _
         Public ReadOnly Property QuavaRel_briravan_ws_sCCService() As String
             Get
                 Return CType(Me("QuavaRel_briravan_ws_sCCService"), String)
