@@ -276,7 +276,8 @@ Namespace Telerik.WinControls.UI
                 Return If(isNull, "", MyBase.Text)
             End Get
             Set(ByVal value As String)
-                MyBase.Text = value
+                Dim parsed As Date
+                If Date.TryParse(value, parsed) Then Me.Value = parsed
             End Set
         End Property
 
