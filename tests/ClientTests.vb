@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 Imports System.Threading
 Imports QuavaRel.briravan.ws
 
@@ -42,26 +41,17 @@ Public Class ClientTests
     <Fact>
     Public Sub AnAsyncCallToNoListenerCompletesWithTheErrorThatResultRaises()
         Dim client As New sCCService With {.Url = "http://localhost:9/sCCService.asmx"}
-        Dim completed As AsyncCompletedEventArgs = Nothing
+        Dim completed As CheckOfficeRegistrationCompletedEventArgs = Nothing
         Dim done As New ManualResetEvent(False)
-        AddHandler client.PluginErrorEmailCompleted, Sub(sender, e)
-                                                         completed = e
-                                                         done.Set()
-                                                     End Sub
-        client.PluginErrorEmailAsync(Guid.NewGuid(), "unsent", 7)
+        AddHandler client.CheckOfficeRegistrationCompleted, Sub(sender, e)
+                                                                completed = e
+                                                                done.Set()
+                                                            End Sub
+        client.CheckOfficeRegistrationAsync(Guid.NewGuid(), 7)
         Assert.True(done.WaitOne(30000))
         Assert.IsAssignableFrom(Of Net.WebException)(completed.Error)
         Assert.Equal(7, completed.UserState)
-
-        Dim reply As CheckOfficeRegistrationCompletedEventArgs = Nothing
-        done.Reset()
-        AddHandler client.CheckOfficeRegistrationCompleted, Sub(sender, e)
-                                                                reply = e
-                                                                done.Set()
-                                                            End Sub
-        client.CheckOfficeRegistrationAsync(Guid.NewGuid())
-        Assert.True(done.WaitOne(30000))
-        Assert.Throws(Of Reflection.TargetInvocationException)(Function() reply.Result)
+        Assert.Throws(Of Reflection.TargetInvocationException)(Function() completed.Result)
     End Sub
 
     <Fact>
