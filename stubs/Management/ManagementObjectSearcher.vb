@@ -33,12 +33,6 @@ Namespace System.Management
             Me.objects = objects
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return objects.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return objects.GetEnumerator()
         End Function
@@ -68,7 +62,7 @@ Namespace System.Management
                 Next
                 Dim socket As String = If(fields.ContainsKey("physical id"), fields("physical id"), "0")
                 If sockets.Add(socket) Then
-                    processors.Add(New ManagementObject(New Dictionary(Of String, Object) From {{"ProcessorID", ProcessorID(fields)}, {"DeviceID", "CPU" & socket}}))
+                    processors.Add(New ManagementObject(New Dictionary(Of String, Object) From {{"ProcessorID", ProcessorID(fields)}}))
                 End If
             Next
             Return New ManagementObjectCollection(processors)

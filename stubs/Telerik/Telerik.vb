@@ -31,12 +31,6 @@ Namespace Telerik.WinControls.UI.Data
 
     Public Class PositionChangedEventArgs
         Inherits EventArgs
-
-        Public Sub New(ByVal position As Integer)
-            Me.Position = position
-        End Sub
-
-        Public ReadOnly Property Position As Integer
     End Class
 
     Public Delegate Sub PositionChangedEventHandler(ByVal sender As Object, ByVal e As PositionChangedEventArgs)
@@ -139,9 +133,6 @@ Namespace Telerik.WinControls.UI
     <Flags()>
     Public Enum StripViewButtons
         None = 0
-        Scroll = 1
-        Close = 2
-        ItemList = 4
         All = -1
     End Enum
 
@@ -181,8 +172,7 @@ Namespace Telerik.WinControls.UI
     End Class
 
     ''' <summary>
-    ''' A list that cannot be typed into. SelectedIndexChanged carries the new position as
-    ''' PositionChangedEventArgs.
+    ''' A list that cannot be typed into. SelectedIndexChanged carries PositionChangedEventArgs.
     ''' </summary>
     Public Class RadDropDownList
         Inherits ComboBox
@@ -196,7 +186,7 @@ Namespace Telerik.WinControls.UI
 
         Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
-            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs(SelectedIndex))
+            RaiseEvent SelectedIndexChanged(Me, New Data.PositionChangedEventArgs())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
