@@ -57,24 +57,28 @@ Public Class DentrixTests
         Assert.Contains(DataServiceCalls(), Function(line) line.StartsWith("PluginErrorEmail" & vbTab & "UserID=" & Guid.Empty.ToString()))
     End Sub
 
-    <Fact>
-    Public Sub UpdatePmsSavesTheConnectionAndStartsTheDataService()
+    <Theory>
+    <InlineData("DentrixG5", "UID=CMSYASP4;")>
+    <InlineData("DentrixG6", "UID=CMSYASP4;")>
+    <InlineData("DentrixG6.2", "DSN=c-treeACE ODBC Driver")>
+    <InlineData("DentrixG4", "Driver={NESG4 ODBC}")>
+    Public Sub UpdatePmsSavesTheConnectionAndStartsTheDataService(ByVal pms As String, ByVal connection As String)
         Dim office As Guid = Guid.NewGuid()
         SaveLocalOffice(office)
         File.WriteAllText(ServiceState, "Stopped")
         Using boxes As New MessageBoxes(), window As New FMain
             window.Show()
             window.isregistered()
-            Find(Of RadDropDownList)(window, "ddlPMS").SelectedValue = "DentrixG5"
+            Find(Of RadDropDownList)(window, "ddlPMS").SelectedValue = pms
             Assert.Equal(DentrixFolder, Find(Of RadTextBox)(window, "txtPMSPath").Text)
             Find(Of RadButton)(window, "btnUpdatePMS").PerformClick()
             Assert.Equal({"Settings successfully updated!"}, boxes.Shown)
             Assert.Equal("Running", File.ReadAllText(ServiceState))
         End Using
         Dim saved As New Setting
-        Assert.Equal("DentrixG5", saved.getPms())
+        Assert.Equal(pms, saved.getPms())
         Assert.Equal(DentrixFolder & "\", saved.getdataPath())
-        Assert.StartsWith("UID=CMSYASP4;", saved.getXmlSettingsLocal().Root.<connectionstring>.Value)
+        Assert.StartsWith(connection, saved.getXmlSettingsLocal().Root.<connectionstring>.Value)
     End Sub
 
 End Class

@@ -48,16 +48,20 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub RestartingARunningServiceStopsAndStartsIt()
+    Public Sub TheServiceButtonStartsAStoppedServiceAndRestartsARunningOne()
         SaveLocalOffice(Nothing)
-        File.WriteAllText(ServiceState, "Running")
+        File.WriteAllText(ServiceState, "Stopped")
         Using boxes As New MessageBoxes("Yes"), form As New FAdvancedSettings(New Setting)
             form.Show()
-            Find(Of RadButton)(form, "btnRestartService").PerformClick()
-            ' Starting a service that is still running fails, so no second message means it was stopped first.
-            Assert.Equal({"Are you sure you want to restart the Data Extraction Service?"}, boxes.Shown)
+            Dim button As RadButton = Find(Of RadButton)(form, "btnRestartService")
+            button.PerformClick()
             Assert.Equal("Running", File.ReadAllText(ServiceState))
             Assert.Equal("Status: Running", Find(Of RadLabel)(form, "lblServiceStatus").Text)
+            Assert.Equal("ReStart Service", button.Text)
+            button.PerformClick()
+            ' Starting a service that is still running fails, so no message beyond the two questions means it was stopped first.
+            Assert.Equal(Enumerable.Repeat("Are you sure you want to restart the Data Extraction Service?", 2), boxes.Shown)
+            Assert.Equal("Running", File.ReadAllText(ServiceState))
         End Using
     End Sub
 
