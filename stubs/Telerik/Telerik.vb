@@ -207,16 +207,11 @@ Namespace Telerik.WinControls.UI
 
         Private isNull As Boolean
         Private shownFormat As DateTimePickerFormat = DateTimePickerFormat.Long
-        Private earliest As Date = DateTimePicker.MinimumDateTime
 
         Public Property NullDate As Date
 
-        Public Shadows Property MinDate As Date
-            Get
-                Return earliest
-            End Get
+        Public Shadows WriteOnly Property MinDate As Date
             Set(ByVal value As Date)
-                earliest = value
                 MyBase.MinDate = If(value < DateTimePicker.MinimumDateTime, DateTimePicker.MinimumDateTime, value)
             End Set
         End Property
