@@ -3,7 +3,8 @@
 '     mono DataService.exe <port> <store folder>
 ' it listens on localhost and answers every operation of sCCService, in the request and reply
 ' shapes that the client's own signatures give:
-' - licence and registration: always refused ("OfficeID not found", never "active", False);
+' - licence and registration: always refused ("OfficeID not found", never "active", False, and
+'   GetConClientUserID finds no licence: Guid.Empty);
 ' - subscriptions and billing: unpaid;
 ' - IUDEUPluginFileData stores a plugin file under (UserID, filename) in the store folder, which
 '   outlives a restart; GetZALREVEXPluginFileData returns it, or "" when there is none;
@@ -68,6 +69,8 @@ Module DataService
                 Return "OfficeID not found"
             Case "CheckOfficeRegistration", "CheckDentalClientLicense", "ClientRegistration", "ConsultantRegistration", "RegisterOfficePMS"
                 Return "not registered"
+            Case "GetConClientUserID"
+                Return Guid.Empty
             Case "CheckPluginSubscription"
                 Return False
             Case "GetSubscriptionInfo", "CreateSubscriptionByString", "CancelSubscriptionByString", "ReActivateSubscriptionByString", "UpdateVendorAccount"
