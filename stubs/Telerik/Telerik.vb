@@ -130,11 +130,15 @@ Namespace Telerik.WinControls.UI
         End Sub
     End Class
 
-    <Flags()>
-    Public Enum StripViewButtons
-        None = 0
-        All = -1
-    End Enum
+    ''' <summary>
+    ''' The strip's buttons, which the designer sets only as a number (CType(-1, ...)). A VB Enum
+    ''' must name a member, and nothing names one, so the number converts to this instead.
+    ''' </summary>
+    Public Structure StripViewButtons
+        Public Shared Widening Operator CType(ByVal value As Integer) As StripViewButtons
+            Return New StripViewButtons
+        End Operator
+    End Structure
 
     Public Class RadPageViewStripElement
         Public Property StripButtons As StripViewButtons
