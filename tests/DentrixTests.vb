@@ -1,60 +1,23 @@
 Imports System.IO
+Imports System.Reflection
 Imports Telerik.WinControls.UI
 Imports WelriNix
 
 ''' <summary>Connecting to the Dentrix stand-in over ODBC, for each Dentrix version.</summary>
 Public Class DentrixTests
 
-    Private Function DentrixSetting(ByVal pms As String) As Setting
-        SaveLocalOffice(Nothing)
-        Dim setting As New Setting
-        setting.setPms(pms)
-        setting.setDataPath(DentrixFolder)
-        Return setting
-    End Function
-
-    <Fact>
-    Public Sub G5AndG6CreateTheirUserAndTheirConnectionStringsOpen()
-        Dim g5 As New DentrixG5(DentrixSetting("DentrixG5"))
-        Assert.Equal("True", g5.TestConnection(g5.getConnectionString()))
-        Dim g6 As New DentrixG6(DentrixSetting("DentrixG6"))
-        Assert.Equal("True", g6.TestConnection(g6.getConnectionString()))
-    End Sub
-
-    <Fact>
-    Public Sub G62AndLaterConnectThroughTheDentrixApi()
-        Dim g62 As New DentrixG6(DentrixSetting("DentrixG6.2"))
-        Dim connectionString As String = g62.getConnectionString()
-        Assert.Equal("DSN=c-treeACE ODBC Driver", connectionString)
-        Assert.Equal("True", g62.TestConnection(connectionString))
-    End Sub
-
-    <Fact>
-    Public Sub G4RegistersItsDriverAndConnects()
-        Dim g4 As New DentrixG4(DentrixSetting("DentrixG4"))
-        Assert.Equal("True", g4.TestConnection(g4.getConnectionString()))
-        Assert.Equal(DentrixFolder & "\NESG4 ODBC.dll", My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Wow6432Node\ODBC\ODBCINST.INI\NESG4 ODBC", "Driver", ""))
-    End Sub
-
-    <Fact>
-    Public Sub TheDataPathIsAFolderHoldingTheVersionsMarkerFile()
-        Dim setting As Setting = DentrixSetting("")
-        Dim empty As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
-        Assert.Equal(DentrixFolder, New Dentrix(setting).getDefaultDataPath(""))
-        Assert.Equal(DentrixFolder, New DentrixG4(setting).getDefaultDataPath(DentrixFolder))
-        Assert.Equal("", New Dentrix(setting).getDefaultDataPath(empty))
-        Assert.Equal("", New DentrixG4(setting).getDefaultDataPath(empty))
-        Assert.Equal(DentrixFolder & "\", setting.getdataPath())
-    End Sub
+    Private Const G4DriverKey As String = "SOFTWARE\Wow6432Node\ODBC\ODBCINST.INI\NESG4 ODBC"
 
     <Fact>
     Public Sub AFailingConnectionReturnsTheDriversMessageAndIsReported()
+        SaveLocalOffice(Nothing)
         Dim errorLog As String = Path.Combine(MainFolder, "errors.log")
         File.Delete(errorLog)
-        Dim result As String = New Dentrix(DentrixSetting("")).TestConnection("DSN=c-treeACE ODBC Driver;UID=nobody")
+        Dim callsBefore As Integer = DataServiceCalls().Length
+        Dim result As String = New Dentrix(New Setting).TestConnection("DSN=c-treeACE ODBC Driver;UID=nobody")
         Assert.Contains("role ""nobody"" does not exist", result)
         Assert.Contains(result, File.ReadAllText(errorLog))
-        Assert.Contains(DataServiceCalls(), Function(line) line.StartsWith("PluginErrorEmail" & vbTab & "UserID=" & Guid.Empty.ToString()))
+        Assert.Contains(DataServiceCalls().Skip(callsBefore), Function(line) line.StartsWith("PluginErrorEmail" & vbTab & "UserID=" & Guid.Empty.ToString()))
     End Sub
 
     <Theory>
@@ -66,6 +29,8 @@ Public Class DentrixTests
         Dim office As Guid = Guid.NewGuid()
         SaveLocalOffice(office)
         File.WriteAllText(ServiceState, "Stopped")
+        DropDentrixUser()
+        My.Computer.Registry.LocalMachine.DeleteSubKey(G4DriverKey, False)
         Using boxes As New MessageBoxes(), window As New FMain
             window.Show()
             window.isregistered()
@@ -79,6 +44,38 @@ Public Class DentrixTests
         Assert.Equal(pms, saved.getPms())
         Assert.Equal(DentrixFolder & "\", saved.getdataPath())
         Assert.StartsWith(connection, saved.getXmlSettingsLocal().Root.<connectionstring>.Value)
+        Assert.Equal(If(pms = "DentrixG4", DentrixFolder & "\NESG4 ODBC.dll", Nothing), My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\" & G4DriverKey, "Driver", Nothing))
     End Sub
+
+    ''' <summary>The folder dialog is answered with a folder that holds only the other versions' marker, then with one that holds this version's.</summary>
+    <Theory>
+    <InlineData("DentrixG4", "odbc140.dll", "Ctree.Data.SqlClient.dll")>
+    <InlineData("DentrixG5", "Ctree.Data.SqlClient.dll", "odbc140.dll")>
+    Public Sub BrowsingTakesOnlyAFolderHoldingTheVersionsMarkerFile(ByVal pms As String, ByVal marker As String, ByVal otherMarker As String)
+        SaveLocalOffice(Guid.NewGuid())
+        Using boxes As New MessageBoxes(), window As New FMain
+            window.Show()
+            window.isregistered()
+            Find(Of RadDropDownList)(window, "ddlPMS").SelectedValue = pms
+            Dim pathBox As RadTextBox = Find(Of RadTextBox)(window, "txtPMSPath")
+            Dim dialog As FolderBrowserDialog = CType(GetType(FMain).GetProperty("fbdPMSDataPath", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), FolderBrowserDialog)
+
+            dialog.SelectedPath = FolderHolding(otherMarker)
+            Find(Of RadButton)(window, "dtnPMSPath").PerformClick()
+            Assert.StartsWith("That does not appear to be a correct path for Dentrix.", boxes.Shown.Single())
+            Assert.Equal(DentrixFolder, pathBox.Text)
+
+            dialog.SelectedPath = FolderHolding(marker)
+            Find(Of RadButton)(window, "dtnPMSPath").PerformClick()
+            Assert.Equal(dialog.SelectedPath, pathBox.Text)
+            Assert.Single(boxes.Shown)
+        End Using
+    End Sub
+
+    Private Function FolderHolding(ByVal marker As String) As String
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
+        File.WriteAllText(Path.Combine(folder, marker), "")
+        Return folder
+    End Function
 
 End Class

@@ -27,6 +27,14 @@ Friend Module Fixtures
         Return If(File.Exists(log), File.ReadAllLines(log), New String() {})
     End Function
 
+    ''' <summary>The stand-in Dentrix database without the user CMSYASP4, as ./run leaves it.</summary>
+    Public Sub DropDentrixUser()
+        Using database As New Data.Odbc.OdbcConnection("DSN=c-treeACE ODBC Driver")
+            database.Open()
+            Call New Data.Odbc.OdbcCommand("DROP ROLE IF EXISTS ""CMSYASP4""", database).ExecuteNonQuery()
+        End Using
+    End Sub
+
     Public Function Find(Of T As Control)(ByVal form As Form, ByVal name As String) As T
         Return CType(form.Controls.Find(name, True).Single(), T)
     End Function
@@ -35,7 +43,8 @@ End Module
 
 ''' <summary>
 ''' Answers every message box that the code under test shows while it lives: keeps its text and
-''' clicks the button with the given caption.
+''' clicks the button with the given caption. A folder dialog is answered OK, with the folder that
+''' the test set as its SelectedPath.
 ''' </summary>
 Friend Class MessageBoxes
     Implements IDisposable
@@ -53,6 +62,9 @@ Friend Class MessageBoxes
         For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
             Shown.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
             box.Controls.OfType(Of Button)().First(Function(b) b.Text = answer OrElse b.Text = "OK").PerformClick()
+        Next
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "DialogForm").ToList()
+            dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
         Next
     End Sub
 
