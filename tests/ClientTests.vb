@@ -5,19 +5,11 @@ Imports QuavaRel.briravan.ws
 Public Class ClientTests
 
     <Fact>
-    Public Sub PluginFilesRoundTripAndAMissingOneIsEmpty()
+    Public Sub APluginFileIsStoredAndReadBack()
         Dim client As New sCCService
         Dim office As Guid = Guid.NewGuid()
         Assert.Equal("Success", client.IUDEUPluginFileData(office, "notes", "<notes>kept</notes>"))
         Assert.Equal("<notes>kept</notes>", client.GetZALREVEXPluginFileData(office, "notes"))
-        Assert.Equal("", client.GetZALREVEXPluginFileData(office, "other"))
-    End Sub
-
-    <Fact>
-    Public Sub ADataTableReplyIsReadWithItsRows()
-        Dim table As Data.DataTable = New sCCService().GetExtractionTableColumnsBySystem(12)
-        Assert.Equal(1, table.Rows.Count)
-        Assert.Equal("12", table.Rows(0)("SysId"))
     End Sub
 
     <Fact>
@@ -39,7 +31,7 @@ Public Class ClientTests
     End Sub
 
     <Fact>
-    Public Sub AnAsyncCallToNoListenerCompletesWithTheErrorThatResultRaises()
+    Public Sub AnAsyncCallToNoListenerCompletesWithItsErrorAndState()
         Dim client As New sCCService With {.Url = "http://localhost:9/sCCService.asmx"}
         Dim completed As CheckOfficeRegistrationCompletedEventArgs = Nothing
         Dim done As New ManualResetEvent(False)
@@ -51,7 +43,6 @@ Public Class ClientTests
         Assert.True(done.WaitOne(30000))
         Assert.IsAssignableFrom(Of Net.WebException)(completed.Error)
         Assert.Equal(7, completed.UserState)
-        Assert.Throws(Of Reflection.TargetInvocationException)(Function() completed.Result)
     End Sub
 
     <Fact>

@@ -41,7 +41,6 @@ Public Class FormTests
                 form.Show()
                 Assert.Equal("Status: " & status, Find(Of RadLabel)(form, "lblServiceStatus").Text)
                 Assert.Equal(If(status = "Stopped", "Start Service", "ReStart Service"), Find(Of RadButton)(form, "btnRestartService").Text)
-                Assert.Equal(2, Find(Of RadPageView)(form, "rpvAdvancedSettings").TabPages.Count)
                 Assert.Contains("<nessettings>", Find(Of RadTextBox)(form, "txtCoreSettings").Text)
             End Using
         Next

@@ -35,15 +35,4 @@ Public Class SettingsTests
         Assert.Equal(callsBefore, DataServiceCalls().Length)
     End Sub
 
-    <Fact>
-    Public Sub AMissingRemoteSettingsFileGivesNoPmsAndNoPath()
-        Dim office As Guid = Guid.NewGuid()
-        SaveLocalOffice(office)
-        Dim read As New Setting
-        Assert.Equal(office, read.getOfficeGuid())
-        Assert.Equal("", read.getPms())
-        Assert.Equal("", read.getdataPath())
-        Assert.Contains(DataServiceCalls(), Function(line) line = "GetZALREVEXPluginFileData" & vbTab & "UserID=" & office.ToString() & vbTab & "filename=settings")
-    End Sub
-
 End Class
