@@ -47,6 +47,23 @@ Public Class DentrixTests
         Assert.Equal(If(pms = "DentrixG4", DentrixFolder & "\NESG4 ODBC.dll", Nothing), My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\" & G4DriverKey, "Driver", Nothing))
     End Sub
 
+    <Fact>
+    Public Sub AServiceThatFailsToStartEndsTheUpdateOnTheErrorPanel()
+        SaveLocalOffice(Guid.NewGuid())
+        ' The service falls back to Stopped in startup. Were the wait unlimited, the service would be
+        ' brought up after a minute, so the test fails, not hangs.
+        File.WriteAllText(ServiceState, "Stopped" & vbLf & "Stopped")
+        Using boxes As New MessageBoxes(), window As New FMain, rescue As New Threading.Timer(Sub(state) File.WriteAllText(ServiceState, "Running"), Nothing, 60000, Threading.Timeout.Infinite)
+            window.Show()
+            window.isregistered()
+            Find(Of RadDropDownList)(window, "ddlPMS").SelectedValue = "DentrixG6.2"
+            Find(Of RadButton)(window, "btnUpdatePMS").PerformClick()
+            Assert.Equal({"Settings successfully updated!", "There was an error please review the error panel for more information."}, boxes.Shown)
+            Assert.True(Find(Of RadPanel)(window, "pnlConnDetails").Visible)
+            Assert.Contains("did not reach Running", Find(Of RadTextBox)(window, "txtErrorDetails").Text)
+        End Using
+    End Sub
+
     ''' <summary>The folder dialog is answered with a folder that holds only the other versions' marker, then with one that holds this version's.</summary>
     <Theory>
     <InlineData("DentrixG4", "odbc140.dll", "Ctree.Data.SqlClient.dll")>

@@ -61,6 +61,15 @@ Public Class FormTests
             ' Starting a service that is still running fails, so no message beyond the two questions means it was stopped first.
             Assert.Equal(Enumerable.Repeat("Are you sure you want to restart the Data Extraction Service?", 2), boxes.Shown)
             Assert.Equal("Running", File.ReadAllText(ServiceState))
+
+            ' A service that falls back to Stopped in startup ends the wait with a message. Were the
+            ' wait unlimited, the service would be brought up after a minute, so the test fails, not hangs.
+            File.WriteAllText(ServiceState, "Stopped" & vbLf & "Stopped")
+            Using rescue As New Threading.Timer(Sub(state) File.WriteAllText(ServiceState, "Running"), Nothing, 60000, Threading.Timeout.Infinite)
+                button.PerformClick()
+            End Using
+            Assert.Equal(4, boxes.Shown.Count)
+            Assert.Contains("did not reach Running", boxes.Shown.Last())
         End Using
     End Sub
 

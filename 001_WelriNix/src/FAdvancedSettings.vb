@@ -10,6 +10,9 @@ Public Class FAdvancedSettings
     Dim cbG4 As Boolean = False
     Dim guOfficeId As Guid
     Dim currentSetting As Setting
+    ' How long the service buttons wait for the service to reach a state, as the service manager
+    ' waits for a service to start.
+    Dim serviceTimeout As TimeSpan = TimeSpan.FromSeconds(30)
     Public Sub New(ByRef newSetting As Setting)
 
         ' This call is required by the designer.
@@ -48,43 +51,44 @@ Public Class FAdvancedSettings
                 Cursor = Cursors.WaitCursor
 
                 ' The service is looked up by its display or service name on the local machine.
-                Dim scServices As New ServiceController("BRIRAVAN Data Service")
+                Using scServices As New ServiceController("BRIRAVAN Data Service")
 
-                Select Case scServices.Status
-                    Case ServiceProcess.ServiceControllerStatus.Stopped
-                        ' Start the service if the current status is stopped.
-                        scServices.Start()
-                        ' WaitForStatus has no timeout here, so the UI thread blocks until the
-                        ' service reaches the state. If it never does, the form hangs.
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                    Select Case scServices.Status
+                        Case ServiceProcess.ServiceControllerStatus.Stopped
+                            ' Start the service if the current status is stopped.
+                            scServices.Start()
+                            ' Each wait gives up after serviceTimeout with a TimeoutException, shown by
+                            ' the Catch, so a service that never reaches the state does not hang the form.
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, serviceTimeout)
 
-                        ServiceStatus()
+                            ServiceStatus()
 
-                    Case ServiceProcess.ServiceControllerStatus.Running
-                        ' For a running service, restart means a full stop followed by a start,
-                        ' each awaited before the next step.
-                        scServices.Stop()
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
-                        scServices.Start()
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                        Case ServiceProcess.ServiceControllerStatus.Running
+                            ' For a running service, restart means a full stop followed by a start,
+                            ' each awaited before the next step.
+                            scServices.Stop()
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, serviceTimeout)
+                            scServices.Start()
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, serviceTimeout)
 
-                        ServiceStatus()
+                            ServiceStatus()
 
-                    Case ServiceProcess.ServiceControllerStatus.Paused
-                        scServices.Continue()
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                        Case ServiceProcess.ServiceControllerStatus.Paused
+                            scServices.Continue()
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, serviceTimeout)
 
-                        ServiceStatus()
+                            ServiceStatus()
 
-                    Case Else
-                        ' Start or stop pending states land here and get the same stop-then-start
-                        ' sequence as Running.
-                        scServices.Stop()
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
-                        scServices.Start()
-                        scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
-                        ServiceStatus()
-                End Select
+                        Case Else
+                            ' Start or stop pending states land here and get the same stop-then-start
+                            ' sequence as Running.
+                            scServices.Stop()
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, serviceTimeout)
+                            scServices.Start()
+                            scServices.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, serviceTimeout)
+                            ServiceStatus()
+                    End Select
+                End Using
 
                 Cursor = Cursors.Default
 
@@ -99,31 +103,32 @@ Public Class FAdvancedSettings
     End Sub
 
     Private Sub ServiceStatus()
-        Dim scServices As New ServiceController("BRIRAVAN Data Service")
+        Using scServices As New ServiceController("BRIRAVAN Data Service")
 
-        Try
-            ' Reading Status queries the service control manager. If no such service is installed,
-            ' it throws and the error is shown.
-            Select Case scServices.Status
-                Case ServiceProcess.ServiceControllerStatus.Stopped
-                    lblServiceStatus.Text = "Status: Stopped"
-                    btnRestartService.Text = "Start Service"
-                Case ServiceProcess.ServiceControllerStatus.Running
-                    lblServiceStatus.Text = "Status: Running"
-                    btnRestartService.Text = "ReStart Service"
-                Case ServiceProcess.ServiceControllerStatus.Paused
-                    lblServiceStatus.Text = "Status: Paused"
-                    btnRestartService.Text = "Start Service"
-                ' Every transitional state (start, stop, pause or continue pending) is reported as
-                ' Pending.
-                Case Else
-                    lblServiceStatus.Text = "Status: Pending"
-                    btnRestartService.Text = "Start Service"
-            End Select
+            Try
+                ' Reading Status queries the service control manager. If no such service is installed,
+                ' it throws and the error is shown.
+                Select Case scServices.Status
+                    Case ServiceProcess.ServiceControllerStatus.Stopped
+                        lblServiceStatus.Text = "Status: Stopped"
+                        btnRestartService.Text = "Start Service"
+                    Case ServiceProcess.ServiceControllerStatus.Running
+                        lblServiceStatus.Text = "Status: Running"
+                        btnRestartService.Text = "ReStart Service"
+                    Case ServiceProcess.ServiceControllerStatus.Paused
+                        lblServiceStatus.Text = "Status: Paused"
+                        btnRestartService.Text = "Start Service"
+                    ' Every transitional state (start, stop, pause or continue pending) is reported as
+                    ' Pending.
+                    Case Else
+                        lblServiceStatus.Text = "Status: Pending"
+                        btnRestartService.Text = "Start Service"
+                End Select
 
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+        End Using
     End Sub
 #End Region
 

@@ -230,13 +230,14 @@ Public Class FMain
                 MessageBox.Show("Settings successfully updated!")
                 HideConnectionErrorPanel()
                 ' The service name must match the installed service exactly. It is started only
-                ' from Stopped, and any other state is left alone. WaitForStatus has no timeout,
-                ' so the form blocks until the service reports Running.
-                Dim sc As New ServiceController("BRIRAVAN Data Service")
-                If sc.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
-                    sc.Start()
-                    sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
-                End If
+                ' from Stopped, and any other state is left alone. A service that does not report
+                ' Running within 30 seconds, as the service manager allows, ends in the Catch.
+                Using sc As New ServiceController("BRIRAVAN Data Service")
+                    If sc.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
+                        sc.Start()
+                        sc.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
+                    End If
+                End Using
             Else
                 If Not connStatus = "True" Then
                     ShowConnectionErrorPanel(1, connStatus)

@@ -2,7 +2,8 @@
 ' Mono. The installed services are the files of the folder that the SERVICE_STATES environment
 ' variable names: one file a service, named as the service, holding its status (Stopped, Running,
 ' Paused ...); the start command installs "BRIRAVAN Data Service" there, stopped. No service
-' program runs: Start, Stop and Continue write the status that the service then reaches.
+' program runs: Start, Stop and Continue write the status that the service then reaches. A second
+' line names where a start ends instead of Running: Stopped for a service that fails in startup.
 Imports System.IO
 
 Namespace System.ServiceProcess
@@ -18,6 +19,7 @@ Namespace System.ServiceProcess
     End Enum
 
     Public Class ServiceController
+        Inherits ComponentModel.Component
         Private ReadOnly name As String
         Private ReadOnly stateFile As String
 
@@ -32,12 +34,14 @@ Namespace System.ServiceProcess
                 If Not File.Exists(stateFile) Then
                     Throw New InvalidOperationException("Service " & name & " was not found on computer '.'.")
                 End If
-                Return CType([Enum].Parse(GetType(ServiceControllerStatus), File.ReadAllText(stateFile).Trim()), ServiceControllerStatus)
+                Return Parse(File.ReadAllLines(stateFile)(0))
             End Get
         End Property
 
         Public Sub Start()
-            Move(Status = ServiceControllerStatus.Stopped, ServiceControllerStatus.Running, "start")
+            Dim allowed As Boolean = Status = ServiceControllerStatus.Stopped
+            Dim lines As String() = File.ReadAllLines(stateFile)
+            Move(allowed, If(lines.Length > 1, Parse(lines(1)), ServiceControllerStatus.Running), "start")
         End Sub
 
         Public Sub [Stop]()
@@ -48,9 +52,13 @@ Namespace System.ServiceProcess
             Move(Status = ServiceControllerStatus.Paused, ServiceControllerStatus.Running, "continue")
         End Sub
 
-        ''' <summary>Waits with no time limit, as the Windows call without a timeout does.</summary>
-        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
+        ''' <summary>Throws TimeoutException when the status is not reached within the timeout.</summary>
+        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
+            Dim watch As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
             Do Until Status = desiredStatus
+                If watch.Elapsed > timeout Then
+                    Throw New TimeoutException("Service " & name & " did not reach " & desiredStatus.ToString() & " within " & timeout.ToString() & ".")
+                End If
                 Threading.Thread.Sleep(250)
             Loop
         End Sub
@@ -59,8 +67,12 @@ Namespace System.ServiceProcess
             If Not allowed Then
                 Throw New InvalidOperationException("Cannot " & verb & " service " & name & " on computer '.'.")
             End If
-            File.WriteAllText(stateFile, reached.ToString())
+            File.WriteAllText(stateFile, String.Join(vbLf, {reached.ToString()}.Concat(File.ReadAllLines(stateFile).Skip(1))))
         End Sub
+
+        Private Shared Function Parse(ByVal status As String) As ServiceControllerStatus
+            Return CType([Enum].Parse(GetType(ServiceControllerStatus), status.Trim()), ServiceControllerStatus)
+        End Function
     End Class
 
 End Namespace
