@@ -28,7 +28,7 @@ Public Class DentrixG4: Inherits Dentrix
         If Environment.Is64BitOperatingSystem Then
             If Directory.Exists(DataPath) Then
                 If Not File.Exists(DataPath & "\NESG4 ODBC.dll") Then
-                    webClient.DownloadFile("http://downloads.example/utilities/NESG4 ODBC.dll", DataPath & "\NESG4 ODBC.dll")
+                    webClient.DownloadFile("https://downloads.example/utilities/NESG4 ODBC.dll", DataPath & "\NESG4 ODBC.dll")
                 End If
 
                 Using regkey As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\ODBC\ODBCINST.INI", True)
@@ -49,7 +49,7 @@ Public Class DentrixG4: Inherits Dentrix
         Else
             If Directory.Exists(DataPath) Then
                 If Not File.Exists(DataPath & "\NESG4 ODBC.dll") Then
-                    webClient.DownloadFile("http://downloads.example/utilities/NESG4 ODBC.dll", DataPath & "\NESG4 ODBC.dll")
+                    webClient.DownloadFile("https://downloads.example/utilities/NESG4 ODBC.dll", DataPath & "\NESG4 ODBC.dll")
                 End If
 
                 Using regkey As RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\ODBC\ODBCINST.INI", True)
