@@ -37,7 +37,7 @@ Public Class FormTests
         SaveLocalOffice(Nothing)
         For Each status As String In {"Stopped", "Running"}
             File.WriteAllText(ServiceState, status)
-            Using form As New FAdvancedSettings(New Setting)
+            Using boxes As New MessageBoxes(), form As New FAdvancedSettings(New Setting)
                 form.Show()
                 Assert.Equal("Status: " & status, Find(Of RadLabel)(form, "lblServiceStatus").Text)
                 Assert.Equal(If(status = "Stopped", "Start Service", "ReStart Service"), Find(Of RadButton)(form, "btnRestartService").Text)
@@ -52,6 +52,8 @@ Public Class FormTests
         File.WriteAllText(ServiceState, "Stopped")
         Using boxes As New MessageBoxes("Yes"), form As New FAdvancedSettings(New Setting)
             form.Show()
+            ' This office has no schedule on the server, which the form reports as it loads.
+            boxes.Shown.Clear()
             Dim button As RadButton = Find(Of RadButton)(form, "btnRestartService")
             button.PerformClick()
             Assert.Equal("Running", File.ReadAllText(ServiceState))
@@ -77,8 +79,10 @@ Public Class FormTests
     Public Sub TheScheduleSavesAnEmptyDayAsEmptyAndLoadsItBack()
         Dim office As Guid = Guid.NewGuid()
         SaveLocalOffice(office)
-        Using form As New FAdvancedSettings(New Setting)
+        Using boxes As New MessageBoxes(), form As New FAdvancedSettings(New Setting)
             form.Show()
+            ' A schedule that could not be loaded is reported: here the server has none yet.
+            Assert.Single(boxes.Shown)
             Find(Of RadPageView)(form, "rpvAdvancedSettings").SelectedPage = Find(Of RadPageViewPage)(form, "pvpDPP")
             Find(Of RadDateTimePicker)(form, "dtpMonday").Value = DateTime.MinValue
             Find(Of RadDateTimePicker)(form, "dtpTuesday").Value = Date.Today.AddHours(14.5)

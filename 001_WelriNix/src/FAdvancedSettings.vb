@@ -158,7 +158,7 @@ Public Class FAdvancedSettings
         Try
             Dim sc As New briravan.ws.sCCService
             ' The office Guid plus "CMSDEU" identifies the server file. An empty or missing file
-            ' makes XElement.Parse throw, and the empty Catch then leaves every picker at its
+            ' makes XElement.Parse throw, and the Catch shows the error, leaving every picker at its
             ' designer value.
             Dim xSettings As XElement = XElement.Parse(sc.GetZALREVEXPluginFileData(guOfficeId, "CMSDEU"))
 
@@ -176,7 +176,7 @@ Public Class FAdvancedSettings
 
                         ' Only an "HH:mm:ss" string is accepted. For example "00:05:00" becomes 0
                         ' h 5 m 0 s on today's date. The Substring pieces are converted to Integer
-                        ' implicitly, so non-digits throw and stop the whole loop.
+                        ' implicitly, so non-digits throw, stop the whole loop and are shown.
                         If strMonday.Length = 8 Then
 
                             Dim tsMonday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strMonday.Substring(0, 2), strMonday.Substring(3, 2), strMonday.Substring(6, 2))
@@ -257,7 +257,7 @@ Public Class FAdvancedSettings
 
             Next
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
