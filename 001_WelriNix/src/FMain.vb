@@ -146,7 +146,7 @@ Public Class FMain
                 Case "Success"
                     isregistered()
                     MessageBox.Show("Office License Key successfully registered!")
-                Case "CaseElse"
+                Case Else
                     MessageBox.Show("Unknown error. Please contact support to resolve.")
             End Select
 
@@ -252,7 +252,7 @@ Public Class FMain
             Me.Cursor = Cursors.Default
 
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
             Dim result = MsgBox("There was an error please review the error panel for more information.", MsgBoxStyle.Critical)
             ShowConnectionErrorPanel(1, ex.Message)
 
