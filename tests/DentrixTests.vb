@@ -78,12 +78,12 @@ Public Class DentrixTests
             Dim dialog As FolderBrowserDialog = CType(GetType(FMain).GetProperty("fbdPMSDataPath", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(window), FolderBrowserDialog)
 
             dialog.SelectedPath = FolderHolding(otherMarker)
-            Find(Of RadButton)(window, "dtnPMSPath").PerformClick()
+            Find(Of RadButton)(window, "btnPMSPath").PerformClick()
             Assert.StartsWith("That does not appear to be a correct path for Dentrix.", boxes.Shown.Single())
             Assert.Equal(DentrixFolder, pathBox.Text)
 
             dialog.SelectedPath = FolderHolding(marker)
-            Find(Of RadButton)(window, "dtnPMSPath").PerformClick()
+            Find(Of RadButton)(window, "btnPMSPath").PerformClick()
             Assert.Equal(dialog.SelectedPath, pathBox.Text)
             Assert.Single(boxes.Shown)
         End Using

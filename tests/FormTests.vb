@@ -12,7 +12,7 @@ Public Class FormTests
             Dim window As New FMain
             window.Show()
             Assert.Equal("Office Key Is UnRegistered", Find(Of RadLabel)(window, "lblKeyStatus").Text)
-            For Each name As String In {"ddlPMS", "txtPMSPath", "dtnPMSPath", "btnUpdatePMS", "btnAdvanced"}
+            For Each name As String In {"ddlPMS", "txtPMSPath", "btnPMSPath", "btnUpdatePMS", "btnAdvanced"}
                 Assert.False(Find(Of Control)(window, name).Enabled, name)
             Next
             Assert.Equal(9, Find(Of RadDropDownList)(window, "ddlPMS").Items.Count)

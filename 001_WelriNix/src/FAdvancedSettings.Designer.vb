@@ -41,7 +41,7 @@ Partial Class FAdvancedSettings
         Me.lblFriday = New Telerik.WinControls.UI.RadLabel()
         Me.dtpThursday = New Telerik.WinControls.UI.RadDateTimePicker()
         Me.lblThursday = New Telerik.WinControls.UI.RadLabel()
-        Me.dtpWednesdsay = New Telerik.WinControls.UI.RadDateTimePicker()
+        Me.dtpWednesday = New Telerik.WinControls.UI.RadDateTimePicker()
         Me.lblWednesday = New Telerik.WinControls.UI.RadLabel()
         Me.dtpTuesday = New Telerik.WinControls.UI.RadDateTimePicker()
         Me.lblTuesday = New Telerik.WinControls.UI.RadLabel()
@@ -72,7 +72,7 @@ Partial Class FAdvancedSettings
         CType(Me.lblFriday, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dtpThursday, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblThursday, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dtpWednesdsay, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtpWednesday, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblWednesday, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dtpTuesday, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.lblTuesday, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -219,7 +219,7 @@ Partial Class FAdvancedSettings
         Me.RadGroupBox1.Controls.Add(Me.lblFriday)
         Me.RadGroupBox1.Controls.Add(Me.dtpThursday)
         Me.RadGroupBox1.Controls.Add(Me.lblThursday)
-        Me.RadGroupBox1.Controls.Add(Me.dtpWednesdsay)
+        Me.RadGroupBox1.Controls.Add(Me.dtpWednesday)
         Me.RadGroupBox1.Controls.Add(Me.lblWednesday)
         Me.RadGroupBox1.Controls.Add(Me.dtpTuesday)
         Me.RadGroupBox1.Controls.Add(Me.lblTuesday)
@@ -340,21 +340,21 @@ Partial Class FAdvancedSettings
         Me.lblThursday.TabIndex = 26
         Me.lblThursday.Text = "Thursday:"
         '
-        'dtpWednesdsay
+        'dtpWednesday
         '
-        Me.dtpWednesdsay.Format = System.Windows.Forms.DateTimePickerFormat.[Time]
-        Me.dtpWednesdsay.Location = New System.Drawing.Point(81, 69)
-        Me.dtpWednesdsay.MaxDate = New Date(9998, 12, 31, 0, 0, 0, 0)
-        Me.dtpWednesdsay.MinDate = New Date(CType(0, Long))
-        Me.dtpWednesdsay.Name = "dtpWednesdsay"
-        Me.dtpWednesdsay.NullableValue = New Date(2017, 3, 14, 0, 0, 0, 0)
-        Me.dtpWednesdsay.NullDate = New Date(CType(0, Long))
-        Me.dtpWednesdsay.ShowUpDown = True
-        Me.dtpWednesdsay.Size = New System.Drawing.Size(97, 20)
-        Me.dtpWednesdsay.TabIndex = 25
-        Me.dtpWednesdsay.TabStop = False
-        Me.dtpWednesdsay.Text = "12:00:00 AM"
-        Me.dtpWednesdsay.Value = New Date(2017, 3, 14, 0, 0, 0, 0)
+        Me.dtpWednesday.Format = System.Windows.Forms.DateTimePickerFormat.[Time]
+        Me.dtpWednesday.Location = New System.Drawing.Point(81, 69)
+        Me.dtpWednesday.MaxDate = New Date(9998, 12, 31, 0, 0, 0, 0)
+        Me.dtpWednesday.MinDate = New Date(CType(0, Long))
+        Me.dtpWednesday.Name = "dtpWednesday"
+        Me.dtpWednesday.NullableValue = New Date(2017, 3, 14, 0, 0, 0, 0)
+        Me.dtpWednesday.NullDate = New Date(CType(0, Long))
+        Me.dtpWednesday.ShowUpDown = True
+        Me.dtpWednesday.Size = New System.Drawing.Size(97, 20)
+        Me.dtpWednesday.TabIndex = 25
+        Me.dtpWednesday.TabStop = False
+        Me.dtpWednesday.Text = "12:00:00 AM"
+        Me.dtpWednesday.Value = New Date(2017, 3, 14, 0, 0, 0, 0)
         '
         'lblWednesday
         '
@@ -471,7 +471,7 @@ Partial Class FAdvancedSettings
         CType(Me.lblFriday, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dtpThursday, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblThursday, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dtpWednesdsay, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtpWednesday, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblWednesday, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dtpTuesday, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.lblTuesday, System.ComponentModel.ISupportInitialize).EndInit()
@@ -501,7 +501,7 @@ Partial Class FAdvancedSettings
     Friend WithEvents lblFriday As Telerik.WinControls.UI.RadLabel
     Friend WithEvents dtpThursday As Telerik.WinControls.UI.RadDateTimePicker
     Friend WithEvents lblThursday As Telerik.WinControls.UI.RadLabel
-    Friend WithEvents dtpWednesdsay As Telerik.WinControls.UI.RadDateTimePicker
+    Friend WithEvents dtpWednesday As Telerik.WinControls.UI.RadDateTimePicker
     Friend WithEvents lblWednesday As Telerik.WinControls.UI.RadLabel
     Friend WithEvents dtpTuesday As Telerik.WinControls.UI.RadDateTimePicker
     Friend WithEvents lblTuesday As Telerik.WinControls.UI.RadLabel

@@ -204,9 +204,9 @@ Public Class FAdvancedSettings
 
                         If strWednesday.Length = 8 Then
                             Dim tsWednesday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strWednesday.Substring(0, 2), strWednesday.Substring(3, 2), strWednesday.Substring(6, 2))
-                            dtpWednesdsay.Value = tsWednesday
+                            dtpWednesday.Value = tsWednesday
                         Else
-                            dtpWednesdsay.Value = DateTime.MinValue
+                            dtpWednesday.Value = DateTime.MinValue
                         End If
 
                     Case "thursday"
@@ -320,7 +320,7 @@ Public Class FAdvancedSettings
         End Try
     End Sub
 
-    Private Sub dtpWednesdsay_ValueChanged(sender As Object, e As EventArgs) Handles dtpWednesdsay.ValueChanged
+    Private Sub dtpWednesday_ValueChanged(sender As Object, e As EventArgs) Handles dtpWednesday.ValueChanged
         Try
             EnableDPPSaveButton(True)
 
@@ -413,8 +413,8 @@ Public Class FAdvancedSettings
 
                     Case "wednesday"
 
-                        If dtpWednesdsay.Text <> "" Then
-                            XElement.Value = dtpWednesdsay.Value.TimeOfDay.ToString.Substring(0, 8)
+                        If dtpWednesday.Text <> "" Then
+                            XElement.Value = dtpWednesday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
                             XElement.Value = ""
                         End If

@@ -32,7 +32,7 @@ Partial Class FMain
         Me.ddlPMS = New Telerik.WinControls.UI.RadDropDownList()
         Me.RadLabel4 = New Telerik.WinControls.UI.RadLabel()
         Me.txtPMSPath = New Telerik.WinControls.UI.RadTextBox()
-        Me.dtnPMSPath = New Telerik.WinControls.UI.RadButton()
+        Me.btnPMSPath = New Telerik.WinControls.UI.RadButton()
         Me.btnUpdatePMS = New Telerik.WinControls.UI.RadButton()
         Me.btnAdvanced = New Telerik.WinControls.UI.RadButton()
         Me.btnClose = New Telerik.WinControls.UI.RadButton()
@@ -52,7 +52,7 @@ Partial Class FMain
         CType(Me.ddlPMS, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RadLabel4, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtPMSPath, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dtnPMSPath, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.btnPMSPath, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnUpdatePMS, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnAdvanced, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.btnClose, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -117,7 +117,7 @@ Partial Class FMain
         Me.RadGroupBox2.Controls.Add(Me.ddlPMS)
         Me.RadGroupBox2.Controls.Add(Me.RadLabel4)
         Me.RadGroupBox2.Controls.Add(Me.txtPMSPath)
-        Me.RadGroupBox2.Controls.Add(Me.dtnPMSPath)
+        Me.RadGroupBox2.Controls.Add(Me.btnPMSPath)
         Me.RadGroupBox2.Controls.Add(Me.btnUpdatePMS)
         Me.RadGroupBox2.Controls.Add(Me.btnAdvanced)
         Me.RadGroupBox2.HeaderText = "Practice Management System"
@@ -160,14 +160,14 @@ Partial Class FMain
         Me.txtPMSPath.Size = New System.Drawing.Size(220, 20)
         Me.txtPMSPath.TabIndex = 3
         '
-        'dtnPMSPath
+        'btnPMSPath
         '
-        Me.dtnPMSPath.Enabled = False
-        Me.dtnPMSPath.Location = New System.Drawing.Point(356, 46)
-        Me.dtnPMSPath.Name = "dtnPMSPath"
-        Me.dtnPMSPath.Size = New System.Drawing.Size(34, 24)
-        Me.dtnPMSPath.TabIndex = 4
-        Me.dtnPMSPath.Text = "..."
+        Me.btnPMSPath.Enabled = False
+        Me.btnPMSPath.Location = New System.Drawing.Point(356, 46)
+        Me.btnPMSPath.Name = "btnPMSPath"
+        Me.btnPMSPath.Size = New System.Drawing.Size(34, 24)
+        Me.btnPMSPath.TabIndex = 4
+        Me.btnPMSPath.Text = "..."
         '
         'btnUpdatePMS
         '
@@ -243,7 +243,7 @@ Partial Class FMain
         CType(Me.ddlPMS, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RadLabel4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtPMSPath, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dtnPMSPath, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.btnPMSPath, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnUpdatePMS, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnAdvanced, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.btnClose, System.ComponentModel.ISupportInitialize).EndInit()
@@ -262,7 +262,7 @@ Partial Class FMain
     Friend WithEvents RadLabel3 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents btnClose As Telerik.WinControls.UI.RadButton
     Friend WithEvents txtPMSPath As Telerik.WinControls.UI.RadTextBox
-    Friend WithEvents dtnPMSPath As Telerik.WinControls.UI.RadButton
+    Friend WithEvents btnPMSPath As Telerik.WinControls.UI.RadButton
     Friend WithEvents RadLabel4 As Telerik.WinControls.UI.RadLabel
     Friend WithEvents btnRegisterKey As Telerik.WinControls.UI.RadButton
     Friend WithEvents RadGroupBox1 As Telerik.WinControls.UI.RadGroupBox

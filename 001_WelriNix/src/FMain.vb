@@ -106,7 +106,7 @@ Public Class FMain
         btnAdvanced.Enabled = True
         btnUpdatePMS.Enabled = True
         txtPMSPath.Enabled = True
-        dtnPMSPath.Enabled = True
+        btnPMSPath.Enabled = True
         ddlPMS.Enabled = True
     End Sub
 
@@ -349,7 +349,7 @@ Public Class FMain
         End Try
     End Sub
 
-    Private Sub dtnPMSPath_Click(sender As Object, e As EventArgs) Handles dtnPMSPath.Click
+    Private Sub btnPMSPath_Click(sender As Object, e As EventArgs) Handles btnPMSPath.Click
         Try
             If ddlPMS.SelectedValue.ToString() = "" Then
                 MessageBox.Show("Please select a Dental System")
