@@ -7,7 +7,7 @@ Public Class Setting
     ''' New Guid() is Guid.Empty, which Nothing also equals; an empty ID means no office is set and
     ''' skips the web service calls.
     ''' </summary>
-    Private officeGuiId As Guid = New Guid()
+    Private officeGuid As Guid = New Guid()
     Private pms As String
     Private dataPath As String
     Private mainFolder As String
@@ -29,8 +29,8 @@ Public Class Setting
         mainFolder = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "DentalPracticePro")
         setCompatiblePms()
         setXmlSettingsLocal()
-        setOfficeGuId()
-        setxmlSettingsRemote(officeGuiId)
+        setOfficeGuid()
+        setxmlSettingsRemote(officeGuid)
         setPms()
         setDataPath()
     End Sub
@@ -75,22 +75,22 @@ Public Class Setting
         Return xmlSettingsLocal
     End Function
     Public Function getOfficeGuid() As Guid
-        Return officeGuiId
+        Return officeGuid
     End Function
-    Private Sub setOfficeGuId()
+    Private Sub setOfficeGuid()
         Dim settingsQuery = From settings As XElement In xmlSettingsLocal.Descendants("nessettings")
                             Select settings
         ' A missing or malformed officeid leaves the ID empty instead of failing the constructor.
         Try
-            officeGuiId = Guid.Parse(settingsQuery.<officeid>.Value)
+            officeGuid = Guid.Parse(settingsQuery.<officeid>.Value)
         Catch ex As Exception
-            officeGuiId = Nothing
+            officeGuid = Nothing
         End Try
     End Sub
     Function setOfficeID(ByVal officeid As String) As Boolean
         ' On an unparsable value the current ID is kept; nothing is written until save.
         Try
-            officeGuiId = Guid.Parse(officeid)
+            officeGuid = Guid.Parse(officeid)
             Return True
         Catch ex As Exception
             Return False
@@ -98,7 +98,7 @@ Public Class Setting
     End Function
     Private Sub setxmlSettingsRemote(ByVal officeId As Guid)
         Dim externalSettings As String = ""
-        If officeGuiId <> Nothing Then
+        If officeGuid <> Nothing Then
             externalSettings = ws.GetZALREVEXPluginFileData(officeId, "settings")
         End If
         If String.IsNullOrEmpty(externalSettings) Then
@@ -163,7 +163,7 @@ Public Class Setting
         ' Both documents are reloaded, but pms, dataPath and the office ID keep their in-memory
         ' values.
         setXmlSettingsLocal()
-        setxmlSettingsRemote(officeGuiId)
+        setxmlSettingsRemote(officeGuid)
     End Sub
 
 End Class
