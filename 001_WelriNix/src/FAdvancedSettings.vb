@@ -165,14 +165,14 @@ Public Class FAdvancedSettings
             Dim tvAppSettings As IEnumerable(Of XElement) = From settings In xSettings.Descendants("nescore") Select settings
             ' Elements() walks the children of every nescore element. If there are several, a
             ' later weekday value overwrites an earlier one.
-            For Each XElement As XElement In tvAppSettings.Elements()
+            For Each element As XElement In tvAppSettings.Elements()
 
                 ' The match is on the exact lowercase name without a namespace, so "Monday" or a
                 ' namespaced element is ignored.
-                Select Case XElement.Name
+                Select Case element.Name
                     Case "monday"
 
-                        Dim strMonday As String = XElement.Value
+                        Dim strMonday As String = element.Value
 
                         ' Only an "HH:mm:ss" string is accepted. For example "00:05:00" becomes 0
                         ' h 5 m 0 s on today's date. The Substring pieces are converted to Integer
@@ -189,7 +189,7 @@ Public Class FAdvancedSettings
                         End If
 
                     Case "tuesday"
-                        Dim strTuesday As String = XElement.Value
+                        Dim strTuesday As String = element.Value
 
                         If strTuesday.Length = 8 Then
                             Dim tsTuesday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strTuesday.Substring(0, 2), strTuesday.Substring(3, 2), strTuesday.Substring(6, 2))
@@ -200,7 +200,7 @@ Public Class FAdvancedSettings
 
                     Case "wednesday"
 
-                        Dim strWednesday As String = XElement.Value
+                        Dim strWednesday As String = element.Value
 
                         If strWednesday.Length = 8 Then
                             Dim tsWednesday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strWednesday.Substring(0, 2), strWednesday.Substring(3, 2), strWednesday.Substring(6, 2))
@@ -211,7 +211,7 @@ Public Class FAdvancedSettings
 
                     Case "thursday"
 
-                        Dim strThursday As String = XElement.Value
+                        Dim strThursday As String = element.Value
 
                         If strThursday.Length = 8 Then
                             Dim tsThursday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strThursday.Substring(0, 2), strThursday.Substring(3, 2), strThursday.Substring(6, 2))
@@ -222,7 +222,7 @@ Public Class FAdvancedSettings
 
                     Case "friday"
 
-                        Dim strFriday As String = XElement.Value
+                        Dim strFriday As String = element.Value
 
                         If strFriday.Length = 8 Then
                             Dim tsFriday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strFriday.Substring(0, 2), strFriday.Substring(3, 2), strFriday.Substring(6, 2))
@@ -233,7 +233,7 @@ Public Class FAdvancedSettings
 
                     Case "saturday"
 
-                        Dim strSaturday As String = XElement.Value
+                        Dim strSaturday As String = element.Value
 
                         If strSaturday.Length = 8 Then
                             Dim tsSaturday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strSaturday.Substring(0, 2), strSaturday.Substring(3, 2), strSaturday.Substring(6, 2))
@@ -244,7 +244,7 @@ Public Class FAdvancedSettings
 
                     Case "sunday"
 
-                        Dim strSunday As String = XElement.Value
+                        Dim strSunday As String = element.Value
 
                         If strSunday.Length = 8 Then
                             Dim tsSunday As DateTime = New DateTime(Date.Today.Year, Date.Today.Month, Date.Today.Day, strSunday.Substring(0, 2), strSunday.Substring(3, 2), strSunday.Substring(6, 2))
@@ -387,9 +387,9 @@ Public Class FAdvancedSettings
             Dim tvAppSettings As IEnumerable(Of XElement) = From settings In xToSave.Descendants("nescore") Select settings
             ' Only weekday elements that already exist are updated. A day missing from the server
             ' file is not added.
-            For Each XElement As XElement In tvAppSettings.Elements()
+            For Each element As XElement In tvAppSettings.Elements()
 
-                Select Case XElement.Name
+                Select Case element.Name
                     Case "monday"
 
                         ' An empty picker text is saved as an empty element, which the load side
@@ -398,58 +398,58 @@ Public Class FAdvancedSettings
                             ' TimeOfDay drops the date part. Substring(0, 8) keeps "HH:mm:ss" and
                             ' cuts off any fraction, so 14:30:00.5 gives "14:30:00.5000000", which
                             ' is saved as "14:30:00".
-                            XElement.Value = dtpMonday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpMonday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                     Case "tuesday"
 
                         If dtpTuesday.Text <> "" Then
-                            XElement.Value = dtpTuesday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpTuesday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                     Case "wednesday"
 
                         If dtpWednesday.Text <> "" Then
-                            XElement.Value = dtpWednesday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpWednesday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
 
                     Case "thursday"
 
                         If dtpThursday.Text <> "" Then
-                            XElement.Value = dtpThursday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpThursday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                     Case "friday"
 
                         If dtpFriday.Text <> "" Then
-                            XElement.Value = dtpFriday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpFriday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                     Case "saturday"
 
                         If dtpSaturday.Text <> "" Then
-                            XElement.Value = dtpSaturday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpSaturday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                     Case "sunday"
 
                         If dtpSunday.Text <> "" Then
-                            XElement.Value = dtpSunday.Value.TimeOfDay.ToString.Substring(0, 8)
+                            element.Value = dtpSunday.Value.TimeOfDay.ToString.Substring(0, 8)
                         Else
-                            XElement.Value = ""
+                            element.Value = ""
                         End If
 
                 End Select
