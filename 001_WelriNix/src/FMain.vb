@@ -69,7 +69,6 @@ Public Class FMain
 
 
         Dim csetup As New cSetup
-        Dim sync As New sCCService
         Try
             Dim regStatus As String = setting.getRegistrationStatus()
 
@@ -253,7 +252,7 @@ Public Class FMain
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            Dim result = MsgBox("There was an error please review the error panel for more information.", MsgBoxStyle.Critical)
+            MsgBox("There was an error please review the error panel for more information.", MsgBoxStyle.Critical)
             ShowConnectionErrorPanel(1, ex.Message)
 
         End Try
